@@ -104,8 +104,9 @@ Public Class FileEncryptorForm
             Dim DES As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
 
-            ' make sure password is min 8 chars
+            ' pad the password to 8 chars (16 bytes); a longer one is hashed down to 16 bytes
             Dim key As Byte() = UE.GetBytes(sPassword.PadRight(8, "*"c))
+            If key.Length > 16 Then key = MD5.Create().ComputeHash(key)
 
             Dim desencrypt As ICryptoTransform = DES.CreateEncryptor(key, key)
             Dim encryptStream As CryptoStream = New CryptoStream(fsEncrypted, desencrypt, CryptoStreamMode.Write)
@@ -138,8 +139,9 @@ Public Class FileEncryptorForm
             Dim DES As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
 
-            ' Make sure key is at least 8 chars
+            ' Pad the password to 8 chars (16 bytes); a longer one is hashed down to 16 bytes
             Dim key As Byte() = UE.GetBytes(sPassword.PadRight(8, "*"c))
+            If key.Length > 16 Then key = MD5.Create().ComputeHash(key)
 
             Dim fsread As FileStream = New FileStream(sOldFilePath, FileMode.Open)
             Dim fswrite As FileStream = New FileStream(sNewFilePath, FileMode.Create)
