@@ -530,8 +530,8 @@ nokeyword:
             End If
 
 
-            tmp = (Asc(tmp)) + offset
-            tmp = Chr(tmp)
+            tmp = (AscW(tmp)) + offset
+            tmp = ChrW(tmp)
             total = total & tmp
         Next
         txtDecrypt.Text = total
@@ -554,8 +554,8 @@ nokeyword:
 
             'subtracting the offset gets the encrypted
             'characters back to the original imput
-            tmp = (Asc(tmp)) - offset
-            tmp = Chr(tmp)
+            tmp = (AscW(tmp)) - offset
+            tmp = ChrW(tmp)
             total = total & tmp
         Next
         txtEncrypt.Text = total

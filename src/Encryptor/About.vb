@@ -1,0 +1,5 @@
+Namespace Encryptor
+Public Class About
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace Encryptor
+Public Class Help
+
+End Class
+End Namespace
