@@ -6,6 +6,10 @@ Public Class FileEncryptorFormTests
 
     Public Sub New()
         Directory.CreateDirectory(folder)
+        ' The form ends a second copy of its process name, and the C# tests' host has the same name.
+        Do While Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName).Length > 1
+            Threading.Thread.Sleep(100)
+        Loop
         form.Show()
     End Sub
 
