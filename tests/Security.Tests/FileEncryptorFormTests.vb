@@ -67,11 +67,10 @@ Public Class FileEncryptorFormTests
     Public Sub BrowseTakesTheChosenFile()
         Dim file As String = Source("x")
         ClickThroughModal(Button("btnBrowse"),
-            Function(dialog)
+            Sub(dialog)
                 dialog.ActiveControl.Text = file
                 dialog.AcceptButton.PerformClick()
-                Return Nothing
-            End Function)
+            End Sub)
         Assert.Equal(file, Box("txtSource").Text)
         Assert.Equal(file & ".enc", Box("txtDestination").Text.Replace("\", "/"))
     End Sub

@@ -10,7 +10,7 @@ Friend Module FormDriver
 
     ' Clicks a button that opens a modal window, closes that window from a timer that runs
     ' inside its message loop, and gives back what the window showed.
-    Function ClickThroughModal(button As Button, Optional answer As Func(Of Form, String) = Nothing) As String
+    Function ClickThroughModal(button As Button, Optional answer As Action(Of Form) = Nothing) As String
         Dim shown As String = Nothing
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
@@ -19,7 +19,7 @@ Friend Module FormDriver
                     If open.Modal Then
                         timer.Stop()
                         If answer IsNot Nothing Then
-                            shown = answer(open)
+                            answer(open)
                         Else
                             shown = CStr(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open))
                             open.Close()
