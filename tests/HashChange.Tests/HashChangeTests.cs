@@ -1,8 +1,10 @@
 namespace Encryptor.Tests
 {
     using System;
-    using System.ComponentModel;
+    using System.Diagnostics;
+    using System.IO;
     using System.Reflection;
+    using System.Threading;
     using System.Windows.Forms;
     using Xunit;
 
@@ -82,13 +84,32 @@ namespace Encryptor.Tests
         }
 
         [Fact]
-        public void WhatIsEncryptionHashRunsUpToOpeningThePage()
+        public void WhatIsEncryptionHashOpensThePage()
         {
-            // No browser here: Mono's Process.Start finds nothing to open the page with.
-            Win32Exception error = Assert.Throws<Win32Exception>(() => this.Click("btn_ques"));
+            // Mono runs the program found on PATH under the URL's own path: a stand-in browser made here.
+            string folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString());
+            string opener = Path.Combine(folder, "https:/en.wikipedia.org/wiki/Cryptographic_hash_function");
+            string opened = Path.Combine(folder, "opened");
+            Directory.CreateDirectory(Path.GetDirectoryName(opener));
+            File.WriteAllText(opener, "#!/bin/sh\necho \"$0\" > " + opened + "\n");
+            Process.Start("chmod", "+x " + opener).WaitForExit();
+            string path = Environment.GetEnvironmentVariable("PATH");
+            Environment.SetEnvironmentVariable("PATH", folder + ":" + path);
+            try
+            {
+                this.Click("btn_ques");
+                for (int wait = 0; wait < 100 && !File.Exists(opened); wait++)
+                {
+                    Thread.Sleep(100);
+                }
 
-            Assert.Contains("System.Diagnostics.Process.Start", error.StackTrace);
-            Assert.Contains("Encryptor.hash_change.btn_ques_Click", error.StackTrace);
+                Assert.EndsWith("/https://en.wikipedia.org/wiki/Cryptographic_hash_function", File.ReadAllText(opened).Trim());
+            }
+            finally
+            {
+                Environment.SetEnvironmentVariable("PATH", path);
+                Directory.Delete(folder, true);
+            }
         }
     }
 }
