@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-
 Public Class EncryptorTests
     Implements IDisposable
 
