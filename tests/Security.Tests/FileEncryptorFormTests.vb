@@ -66,6 +66,8 @@ Public Class FileEncryptorFormTests
     <Fact>
     Public Sub BrowseTakesTheChosenFile()
         Dim file As String = Source("x")
+        ' Mono's file dialog can open on the desktop folder, and refuses typed paths where that folder is missing.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory))
         ClickThroughModal(Button("btnBrowse"),
             Sub(dialog)
                 dialog.ActiveControl.Text = file
