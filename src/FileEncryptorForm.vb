@@ -98,9 +98,11 @@ Public Class FileEncryptorForm
     End Sub
 
     Private Sub EncryptFile(ByVal sPassword As String, ByVal sOldFilePath As String, ByVal sNewFilePath As String)
+        Dim fsInput As FileStream = Nothing
+        Dim fsEncrypted As FileStream = Nothing
         Try
-            Dim fsInput As FileStream = New FileStream(sOldFilePath, FileMode.Open)
-            Dim fsEncrypted As FileStream = New FileStream(sNewFilePath, FileMode.Create)
+            fsInput = New FileStream(sOldFilePath, FileMode.Open)
+            fsEncrypted = New FileStream(sNewFilePath, FileMode.Create)
             Dim DES As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
 
@@ -121,7 +123,11 @@ Public Class FileEncryptorForm
             fsInput.Close()
             encryptStream.Close()
             fsEncrypted.Close()
-        Catch
+        Catch ex As Exception
+            If fsInput IsNot Nothing Then fsInput.Close()
+            If fsEncrypted IsNot Nothing Then fsEncrypted.Close()
+            MsgBox("Your source file was not encrypted... " & ex.Message, 16)
+            Exit Sub
         End Try
         EncryptButton.Enabled = False
         DecryptButton.Enabled = False
@@ -135,6 +141,10 @@ Public Class FileEncryptorForm
     End Sub
 
     Private Sub DecryptFile(ByVal sPassword As String, ByVal sOldFilePath As String, ByVal sNewFilePath As String)
+        Dim fsread As FileStream = Nothing
+        Dim fswrite As FileStream = Nothing
+        ' decrypt into a temporary file, so a wrong password leaves an existing destination as it was
+        Dim sTempFilePath As String = Path.GetTempFileName()
         Try
             Dim DES As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
@@ -143,8 +153,8 @@ Public Class FileEncryptorForm
             Dim key As Byte() = UE.GetBytes(sPassword.PadRight(8, "*"c))
             If key.Length > 16 Then key = MD5.Create().ComputeHash(key)
 
-            Dim fsread As FileStream = New FileStream(sOldFilePath, FileMode.Open)
-            Dim fswrite As FileStream = New FileStream(sNewFilePath, FileMode.Create)
+            fsread = New FileStream(sOldFilePath, FileMode.Open)
+            fswrite = New FileStream(sTempFilePath, FileMode.Create)
             Dim desencrypt As ICryptoTransform = DES.CreateDecryptor(key, key)
             Dim cryptostreamDecr As CryptoStream = New CryptoStream(fsread, desencrypt, CryptoStreamMode.Read)
             Dim bytebuffer As Integer
@@ -157,7 +167,14 @@ Public Class FileEncryptorForm
             fswrite.Close()
             cryptostreamDecr.Close()
             fsread.Close()
-        Catch
+            File.Copy(sTempFilePath, sNewFilePath, True)
+            File.Delete(sTempFilePath)
+        Catch ex As Exception
+            If fsread IsNot Nothing Then fsread.Close()
+            If fswrite IsNot Nothing Then fswrite.Close()
+            File.Delete(sTempFilePath)
+            MsgBox("Your source file was not decrypted... " & ex.Message, 16)
+            Exit Sub
         End Try
         EncryptButton.Enabled = False
         DecryptButton.Enabled = False

@@ -99,6 +99,19 @@ Public Class FileEncryptorFormTests
     End Sub
 
     <Fact>
+    Public Sub FailuresAreReportedAndKeepTheDestination()
+        Assert.StartsWith("Your source file was not encrypted", Encrypt(Path.Combine(folder, "missing.txt"), "secret"))
+
+        Dim plain As String = Source("hello world")
+        Encrypt(plain, "secret")
+        Source("kept")
+        Assert.StartsWith("Your source file was not decrypted", Decrypt(plain & ".enc", "wrong"))
+        Assert.Equal("kept", System.IO.File.ReadAllText(plain))
+        Decrypt(plain & ".enc", "secret")
+        Assert.Equal("hello world", System.IO.File.ReadAllText(plain))
+    End Sub
+
+    <Fact>
     Public Sub PasswordsLongerThanEightCharactersRoundTrip()
         For Each password As String In {"123456789", "123456789012"}
             Dim plain As String = Source("some text to keep")
