@@ -59,6 +59,7 @@ nokeyword:
         'it also sets offset to 1
         'when an error is found it displays a status to the text
         offset = 1
+        lblOffset.Text = offset
         StatusError()
     End Sub
     Private Sub StatusStartupSuccessful()
@@ -175,7 +176,7 @@ nokeyword:
             lblStatus.ForeColor = Color.Black
         End If
     End Sub
-    Private Sub txtKeyword_KeyDown(sender As Object, e As KeyEventArgs) Handles txtKeyword.KeyDown
+    Private Sub txtKeyword_KeyUp(sender As Object, e As KeyEventArgs) Handles txtKeyword.KeyUp
         CalculateOffset()
     End Sub
 
@@ -530,7 +531,8 @@ nokeyword:
             End If
 
 
-            tmp = (AscW(tmp)) + offset
+            'codes past the last character wrap round to the first
+            tmp = (AscW(tmp) + offset) And &HFFFF
             tmp = ChrW(tmp)
             total = total & tmp
         Next
@@ -554,7 +556,7 @@ nokeyword:
 
             'subtracting the offset gets the encrypted
             'characters back to the original imput
-            tmp = (AscW(tmp)) - offset
+            tmp = (AscW(tmp) - offset) And &HFFFF
             tmp = ChrW(tmp)
             total = total & tmp
         Next

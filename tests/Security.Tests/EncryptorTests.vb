@@ -72,7 +72,7 @@ Public Class EncryptorTests
 
     <Fact>
     Public Sub LongTextsComeBackUnchanged()
-        Dim text As String = New String("z"c, 500) & " and the rest ~ of it"
+        Dim text As String = New String("z"c, 17000) & " and the rest ~ of it"
         Find(Of RadioButton)(form, "rdb2Offset").PerformClick()
         Assert.Equal(text, Decrypt(Encrypt(text)))
     End Sub
@@ -87,7 +87,7 @@ Public Class EncryptorTests
     <Fact>
     Public Sub BlankKeywordGivesOffsetOneAndAnError()
         Box("txtKeyword").Text = ""
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box("txtKeyword"), {New KeyEventArgs(Keys.Back)})
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box("txtKeyword"), {New KeyEventArgs(Keys.Back)})
         Assert.Equal("ERR 901: Keyword Blank", Status())
         Assert.Equal(ChrW(65 + 1 + 2), Encrypt("A"))
     End Sub
