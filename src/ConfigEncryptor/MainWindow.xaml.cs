@@ -30,6 +30,7 @@ namespace Encryptor
                 // files from the previously selected path.
                 CleanUpWebConfigFiles();
                 tbConfigFilePath.Text = string.Empty;
+                btnEncrypt.IsEnabled = false;
 
                 var fileDialog = new OpenFileDialog
                 {
