@@ -263,11 +263,11 @@ namespace Encryptor
 
         private void reset_hash_Click(object sender, EventArgs e)
         {
-            // The same literal must go to the setting and to Form1.hash, or the two would disagree
-            // until restart.
-            Properties.Settings.Default.hash = "m0n##b";
+            // The setting goes back to its default, kept with the settings and not in this code, and
+            // Form1.hash takes the same value, or the two would disagree until restart.
+            Properties.Settings.Default.Reset();
             Properties.Settings.Default.Save();
-            Form1.hash = "m0n##b";
+            Form1.hash = Properties.Settings.Default.hash;
             this.reset_hash.Text = "Done!!";
         }
     }

@@ -76,6 +76,8 @@ namespace Encryptor.Tests
         public void ResetWritesTheDefaultHash()
         {
             Form1.hash = "other";
+            Properties.Settings.Default.hash = "other";
+            Properties.Settings.Default.Save();
             this.Click("reset_hash");
 
             Assert.Equal("m0n##b", new Properties.Settings().hash);
