@@ -263,8 +263,8 @@ namespace Encryptor
 
         private void reset_hash_Click(object sender, EventArgs e)
         {
-            // The setting goes back to its default, kept with the settings and not in this code, and
-            // Form1.hash takes the same value, or the two would disagree until restart.
+            // The setting goes back to its default, and Form1.hash takes the same value, or the two
+            // would disagree until restart.
             Properties.Settings.Default.Reset();
             Properties.Settings.Default.Save();
             Form1.hash = Properties.Settings.Default.hash;
