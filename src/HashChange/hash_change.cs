@@ -75,7 +75,6 @@ namespace Encryptor
             this.bunifuSeparator2 = new BunifuSeparator();
             this.bunifuSeparator1 = new BunifuSeparator();
             base.SuspendLayout();
-            BunifuFlatButton btn_ques = this.btn_ques;
             btn_ques.TextFont = new Font("Microsoft Sans Serif", 9.75f, FontStyle.Regular, GraphicsUnit.Point, 0);
             btn_ques.Location = new Point(0xf, 0xed);
             btn_ques.Name = "btn_ques";
@@ -108,7 +107,6 @@ namespace Encryptor
             btn_ques.TextAlign = ContentAlignment.MiddleCenter;
             btn_ques.Textcolor = Color.White;
             btn_ques.Click += new EventHandler(this.btn_ques_Click);
-            BunifuFlatButton btn_change = this.btn_change;
             btn_change.TextFont = new Font("Microsoft Sans Serif", 9.75f, FontStyle.Regular, GraphicsUnit.Point, 0);
             btn_change.Location = new Point(0x1be, 0x68);
             btn_change.Name = "btn_change";
@@ -157,7 +155,6 @@ namespace Encryptor
             this.txt_hash.Size = new Size(0x18e, 0x2c);
             this.txt_hash.TabIndex = 0x13;
             this.txt_hash.TextAlign = HorizontalAlignment.Left;
-            BunifuFlatButton reset_hash = this.reset_hash;
             reset_hash.TextFont = new Font("Microsoft Sans Serif", 9.75f, FontStyle.Regular, GraphicsUnit.Point, 0);
             reset_hash.Location = new Point(0xf, 190);
             reset_hash.Name = "reset_hash";
