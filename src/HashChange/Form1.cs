@@ -25,7 +25,7 @@ namespace Encryptor
             this.hash_change1.Name = "hash_change1";
             base.AutoScaleDimensions = new SizeF(6f, 13f);
             base.AutoScaleMode = AutoScaleMode.Font;
-            base.ClientSize = new Size(0x23e, 0x123);
+            base.ClientSize = new Size(574, 291);
             base.Controls.Add(this.hash_change1);
             base.Name = "Form1";
             this.Text = "Encryption Hash";
