@@ -19,7 +19,7 @@ Public Class FileEncryptorForm
 
     End Sub
 
-    Private Sub AKDS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FileEncryptorForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If UBound(Process.GetProcessesByName(Process.GetCurrentProcess.ProcessName)) > 0 Then
             MsgBox("This program is already running !", MsgBoxStyle.Critical, "Fallout[File Encryptor]")
             End
