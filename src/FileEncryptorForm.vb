@@ -126,7 +126,7 @@ Public Class FileEncryptorForm
         Catch ex As Exception
             If fsInput IsNot Nothing Then fsInput.Close()
             If fsEncrypted IsNot Nothing Then fsEncrypted.Close()
-            MsgBox("Your source file was not encrypted... " & ex.Message, 16)
+            MsgBox("Your source file was not encrypted... " & ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
         EncryptButton.Enabled = False
@@ -136,7 +136,7 @@ Public Class FileEncryptorForm
         SourceTextBox.Text = ""
         DestinationTextBox.Text = ""
         PasswordTextBox.Text = ""
-        MsgBox("Your source file was encrypted to... " & tempfile, 64)
+        MsgBox("Your source file was encrypted to... " & tempfile, MsgBoxStyle.Information)
 
     End Sub
 
@@ -173,7 +173,7 @@ Public Class FileEncryptorForm
             If fsread IsNot Nothing Then fsread.Close()
             If fswrite IsNot Nothing Then fswrite.Close()
             File.Delete(sTempFilePath)
-            MsgBox("Your source file was not decrypted... " & ex.Message, 16)
+            MsgBox("Your source file was not decrypted... " & ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
         EncryptButton.Enabled = False
@@ -183,7 +183,7 @@ Public Class FileEncryptorForm
         SourceTextBox.Text = ""
         DestinationTextBox.Text = ""
         PasswordTextBox.Text = ""
-        MsgBox("Your source file was decrypted to... " & tempfile, 64)
+        MsgBox("Your source file was decrypted to... " & tempfile, MsgBoxStyle.Information)
     End Sub
 
 
