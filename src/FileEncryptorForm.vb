@@ -103,15 +103,15 @@ Public Class FileEncryptorForm
         Try
             fsInput = New FileStream(sOldFilePath, FileMode.Open)
             fsEncrypted = New FileStream(sNewFilePath, FileMode.Create)
-            Dim DES As RijndaelManaged = New RijndaelManaged
+            Dim Cipher As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
 
             ' pad the password to 8 chars (16 bytes); a longer one is hashed down to 16 bytes
             Dim key As Byte() = UE.GetBytes(sPassword.PadRight(8, "*"c))
             If key.Length > 16 Then key = MD5.Create().ComputeHash(key)
 
-            Dim desencrypt As ICryptoTransform = DES.CreateEncryptor(key, key)
-            Dim encryptStream As CryptoStream = New CryptoStream(fsEncrypted, desencrypt, CryptoStreamMode.Write)
+            Dim encryptor As ICryptoTransform = Cipher.CreateEncryptor(key, key)
+            Dim encryptStream As CryptoStream = New CryptoStream(fsEncrypted, encryptor, CryptoStreamMode.Write)
 
             Dim bytebuffer As Integer
             bytebuffer = fsInput.ReadByte()
@@ -146,7 +146,7 @@ Public Class FileEncryptorForm
         ' decrypt into a temporary file, so a wrong password leaves an existing destination as it was
         Dim sTempFilePath As String = Path.GetTempFileName()
         Try
-            Dim DES As RijndaelManaged = New RijndaelManaged
+            Dim Cipher As RijndaelManaged = New RijndaelManaged
             Dim UE As UnicodeEncoding = New UnicodeEncoding
 
             ' Pad the password to 8 chars (16 bytes); a longer one is hashed down to 16 bytes
@@ -155,8 +155,8 @@ Public Class FileEncryptorForm
 
             fsread = New FileStream(sOldFilePath, FileMode.Open)
             fswrite = New FileStream(sTempFilePath, FileMode.Create)
-            Dim desencrypt As ICryptoTransform = DES.CreateDecryptor(key, key)
-            Dim cryptostreamDecr As CryptoStream = New CryptoStream(fsread, desencrypt, CryptoStreamMode.Read)
+            Dim decryptor As ICryptoTransform = Cipher.CreateDecryptor(key, key)
+            Dim cryptostreamDecr As CryptoStream = New CryptoStream(fsread, decryptor, CryptoStreamMode.Read)
             Dim bytebuffer As Integer
             bytebuffer = cryptostreamDecr.ReadByte()
 
