@@ -17,7 +17,7 @@ Partial Class FileEncryptorForm
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents SourceTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FileEncryptor As System.Windows.Forms.Label
+    Friend WithEvents SourceLabel As System.Windows.Forms.Label
     Friend WithEvents BrowseButton As System.Windows.Forms.Button
     Friend WithEvents EncryptButton As System.Windows.Forms.Button
     Friend WithEvents DecryptButton As System.Windows.Forms.Button
@@ -34,7 +34,7 @@ Partial Class FileEncryptorForm
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(FileEncryptorForm))
         Me.SourceTextBox = New System.Windows.Forms.TextBox
-        Me.FileEncryptor = New System.Windows.Forms.Label
+        Me.SourceLabel = New System.Windows.Forms.Label
         Me.BrowseButton = New System.Windows.Forms.Button
         Me.EncryptButton = New System.Windows.Forms.Button
         Me.DecryptButton = New System.Windows.Forms.Button
@@ -54,13 +54,13 @@ Partial Class FileEncryptorForm
         Me.SourceTextBox.TabIndex = 0
         Me.SourceTextBox.Text = ""
         '
-        'FileEncryptor
+        'SourceLabel
         '
-        Me.FileEncryptor.Location = New System.Drawing.Point(8, 16)
-        Me.FileEncryptor.Name = "lblFile"
-        Me.FileEncryptor.Size = New System.Drawing.Size(64, 16)
-        Me.FileEncryptor.TabIndex = 1
-        Me.FileEncryptor.Text = "Source File"
+        Me.SourceLabel.Location = New System.Drawing.Point(8, 16)
+        Me.SourceLabel.Name = "lblFile"
+        Me.SourceLabel.Size = New System.Drawing.Size(64, 16)
+        Me.SourceLabel.TabIndex = 1
+        Me.SourceLabel.Text = "Source File"
         '
         'BrowseButton
         '
@@ -146,7 +146,7 @@ Partial Class FileEncryptorForm
         Me.Controls.Add(Me.DecryptButton)
         Me.Controls.Add(Me.EncryptButton)
         Me.Controls.Add(Me.BrowseButton)
-        Me.Controls.Add(Me.FileEncryptor)
+        Me.Controls.Add(Me.SourceLabel)
         Me.Enabled = False
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
